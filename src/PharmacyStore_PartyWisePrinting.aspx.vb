@@ -110,8 +110,13 @@ Partial Public Class PharmacyStore_PartyWisePrinting
         hdncode1.Value = hdncode.Value
         If sCode <> "" Then
             dtsuppliers = objpharmacy.GetSupplierwiseDetails(ffromdate, tToDate, sCode)
-            ' When rows are found, only the print view is opened and the repeater is not bound.
             If dtsuppliers.Rows.Count > 0 Then
+                rptList.DataSource = dtsuppliers
+                rptList.DataBind()
+                DivBottomSave.Visible = True
+                divview.Visible = True
+                divsearch.Visible = False
+                divsupplier1.Visible = False
                 RunScript("viewSupplierWisePrint();", False)
             Else
                 rptList.DataSource = dtsuppliers

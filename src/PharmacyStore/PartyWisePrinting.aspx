@@ -153,7 +153,14 @@
                                 <div style="margin-top:2px;">
                      <asp:Repeater ID="rptList" runat="server">
                                                 <HeaderTemplate>
-                                                    
+                                                    <table class="CommonTable" style="width:100%;" cellpadding="2">
+                                                        <tr class="TableHeader">
+                                                            <th style="text-align: left;">Sl No</th>
+                                                            <th style="text-align: left;">Order Date</th>
+                                                            <th style="text-align: left;">Alias</th>
+                                                            <th style="text-align: left;">Item</th>
+                                                            <th style="text-align: right; padding-right:25px;">Order No</th>
+                                                        </tr>
                                                 </HeaderTemplate>
                                                 <ItemTemplate>
                                                         <tr class="TableData" style="height:20px;">
