@@ -1,6 +1,7 @@
 #!/usr/bin/env bash
 # Installs what is missing, starts PostgreSQL (creating the database from schema.sql if absent),
-# builds the site and serves it on 127.0.0.1:$SITE_PORT behind nginx, then prints the page's URL.
+# installs the page's browser libraries, builds the site and serves it on 127.0.0.1:$SITE_PORT
+# behind nginx, then prints the page's URL.
 set -euo pipefail
 cd "$(dirname "$0")"
 ROOT="$PWD"
@@ -27,6 +28,7 @@ if ! su postgres -c "psql -tAc \"SELECT 1 FROM pg_database WHERE datname='pharma
     PGPASSWORD=pharmacy psql -q -h 127.0.0.1 -U pharmacy -d pharmacystore -f schema.sql
 fi
 
+npm install --no-audit --no-fund --silent
 dotnet build stubs/Login.vbproj -nologo -v q
 
 # Serve src/ through fastcgi-mono-server4 behind nginx.
@@ -38,10 +40,17 @@ pid $RUN/nginx.pid;
 error_log $RUN/nginx-error.log;
 events {}
 http {
+    include /etc/nginx/mime.types;
     access_log off;
     server {
         listen 127.0.0.1:$SITE_PORT;
         root $ROOT/src;
+        # The browser libraries from npm, at the paths the page names.
+        location = /jqueryui/js/jquery.js { alias $ROOT/node_modules/jquery/dist/jquery.js; }
+        location = /jqueryui/js/jquery-ui.js { alias $ROOT/node_modules/jquery-ui-dist/jquery-ui.js; }
+        location = /jqueryui/js/jquery.dataTables.js { alias $ROOT/node_modules/datatables/media/js/jquery.dataTables.js; }
+        location = /jqueryui/css/cupertino/jquery-ui-1.10.0.custom.css { alias $ROOT/node_modules/jquery-ui-dist/jquery-ui.css; }
+        location /jqueryui/css/cupertino/images/ { alias $ROOT/node_modules/jquery-ui-dist/images/; }
         location / {
             include /etc/nginx/fastcgi_params;
             fastcgi_param PATH_INFO "";

@@ -135,16 +135,16 @@ Namespace ASP
             parameterContainer.Controls(2).RenderControl(__w)
             parameterContainer.Controls(3).RenderControl(__w)
             parameterContainer.Controls(4).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 652, 9, True)
+            Me.WriteUTF8ResourceString(__w, 652, 160, True)
             parameterContainer.Controls(5).RenderControl(__w)
             __w.Write(vbCrLf & "    <script type=""text/javascript"" src=""../jqueryui/js/jquery.dataTables.js""></script>" & vbCrLf & "    <script src=""../jqueryui/js/jquery-DT-pagination.js"" type=""text/javascript""></script>" & vbCrLf & "    ")
             parameterContainer.Controls(6).RenderControl(__w)
             parameterContainer.Controls(7).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 1119, 322, True)
+            Me.WriteUTF8ResourceString(__w, 1270, 1750, True)
             __w.Write(DateTime.Now.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture))
             __w.Write("');" & vbCrLf & "            //            $('#txtTo').val('")
             __w.Write(DateTime.Now.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture))
-            Me.WriteUTF8ResourceString(__w, 1670, 905, True)
+            Me.WriteUTF8ResourceString(__w, 3249, 905, True)
         End Sub
 
         <DebuggerNonUserCode()>
@@ -203,13 +203,13 @@ Namespace ASP
             DirectCast(div, IAttributeAccessor).SetAttribute("class", "SubDivStyle LGBorder")
             Dim fromInput, toInput As HtmlInputText
             Dim parser As IParserAccessor = div
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(3791, 850, True))
+            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(5370, 850, True))
             fromInput = __BuildControltxtFrom()
             parser.AddParsedSubObject(fromInput)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                          </td>" & vbCrLf & "                          <td>" & vbCrLf & "                          To Date" & vbCrLf & "                          </td>" & vbCrLf & "                          <td>" & vbCrLf & "                            "))
             toInput = __BuildControltxtTo()
             parser.AddParsedSubObject(toInput)
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(5162, 1150, True))
+            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(6741, 1150, True))
             Return div
         End Function
 
@@ -270,7 +270,7 @@ Namespace ASP
         <DebuggerNonUserCode()>
         Private Sub __BuildControl__control13(ByVal __ctrl As Control)
             Dim parser As IParserAccessor = __ctrl
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(7238, 841, True))
+            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(8817, 841, True))
         End Sub
 
         <DebuggerNonUserCode()>
@@ -458,7 +458,7 @@ Namespace ASP
             Dim hideShowButton, closeButton As Button
             Dim codeHidden As HtmlInputHidden
             Dim parser As IParserAccessor = __ctrl
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(3459, 268, True))
+            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(5038, 268, True))
             searchDiv = __BuildControldivsearch()
             parser.AddParsedSubObject(searchDiv)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                        "))
@@ -547,7 +547,7 @@ Namespace ASP
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & vbCrLf & "<!DOCTYPE html PUBLIC ""-//W3C//DTD XHTML 1.0 Transitional//EN"" ""http://www.w3.org/TR/xhtml1/DTD/xhtml1-transitional.dtd"">" & vbCrLf & "<html xmlns=""http://www.w3.org/1999/xhtml"">" & vbCrLf))
             head = __BuildControl__control2()
             parser.AddParsedSubObject(head)
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(2582, 12, True))
+            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(4161, 12, True))
             form = __BuildControlform1()
             parser.AddParsedSubObject(form)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "</body>" & vbCrLf & "</html>" & vbCrLf))

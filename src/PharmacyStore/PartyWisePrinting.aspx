@@ -8,7 +8,8 @@
     <link href="../css/EMRStyle.css" rel="stylesheet" type="text/css" />
     <link href="../css/EMRPatientRecord.css" rel="stylesheet" type="text/css" />
     <link href="../css/NSStyle.css" rel="stylesheet" type="text/css" />
-   
+    <script type="text/javascript" src="../jqueryui/js/jquery.js"></script>
+    <script type="text/javascript" src="../jqueryui/js/jquery-ui.js"></script>
     <link href="../jqueryui/css/cupertino/jquery-ui-1.10.0.custom.css" rel="stylesheet"
         type="text/css" />
     <script type="text/javascript" src="../jqueryui/js/jquery.dataTables.js"></script>
@@ -30,6 +31,42 @@
         }
     </style>
 <script type="text/javascript">
+    // The code-behind registers these before the form's content, so each waits for the page to be ready.
+    function updateDates() {
+        $(function () { $('#txtFrom, #txtTo').datepicker({ dateFormat: 'dd/mm/yy' }); });
+    }
+    function SetDataTable() {
+        $(function () { $('#PDCTable').DataTable({ paging: false, ordering: false, retrieve: true }); });
+    }
+    function ShowError(title, message) {
+        $(function () { $('#divMessage').text(title + ': ' + message).show(); });
+    }
+    function viewSupplierWisePrint() {
+        $(function () { window.print(); });
+    }
+    function ShowScheme() {
+        $('#divViewSupplier').show();
+    }
+    $(document).on('change', '#chkAll', function () {
+        $('#PDCTable td[data-SUcode] input:checkbox').prop('checked', this.checked);
+    });
+    $(document).on('click', '#btnShow', function () {
+        var codes = $('#PDCTable td[data-SUcode]').filter(function () {
+            return $(this).find('input:checkbox').prop('checked');
+        }).map(function () { return $(this).attr('data-SUcode'); }).get();
+        $('#divMessage').hide();
+        $('#hdncode').val(codes.join(','));
+        $('#btnhideshow').click();
+    });
+    $(document).on('click', '#cmdPrint', function () {
+        window.print();
+        return false;
+    });
+    $(document).on('click', '#btnclose, #cmdClose', function () {
+        window.close();
+        return false;
+    });
+
     $(function () {
         $('#txtFrom').val('<%=DateTime.Now.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)%>');
             //            $('#txtTo').val('<%=DateTime.Now.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)%>');
