@@ -20,8 +20,8 @@ Namespace Cylaza.Mediware.CAS.Domain
                 If code.Trim() <> "" Then values.Add(code.Trim())
             Next
             Dim marks As String = String.Join(",", values.ConvertAll(Function(v) "?"))
-            values.Add(fromDate.Date)
-            values.Add(toDate.Date)
+            values.Add(fromDate)
+            values.Add(toDate)
             Return _db.GetDataTable("SELECT OR_DATE, MCC_ALIAS, ITC_DESC, ORN_MANUAL FROM SUPPLIER_ORDER" &
                                     " WHERE SU_CODE IN (" & marks & ") AND OR_DATE BETWEEN ? AND ? ORDER BY OR_DATE, ORN_MANUAL",
                                     values.ToArray())
