@@ -64,8 +64,8 @@ Partial Public Class PharmacyStore_PartyWisePrinting
 
             For i = 0 To dtsuppliers.Rows.Count - 1
                 s += "<tr>"
-                ' A null name gives an empty cell, and other names are shown in proper case.
-                s += "<td> " & StrConv(IIf(IsDBNull(dtsuppliers.Rows(i)("SUC_NAME")), "", dtsuppliers.Rows(i)("SUC_NAME")), VbStrConv.ProperCase) & "</td>"
+                ' A null name gives an empty cell, and other names are shown in proper case, HTML-encoded.
+                s += "<td> " & HttpUtility.HtmlEncode(StrConv(IIf(IsDBNull(dtsuppliers.Rows(i)("SUC_NAME")), "", dtsuppliers.Rows(i)("SUC_NAME")), VbStrConv.ProperCase)) & "</td>"
                 ' Each row's checkbox sits in the cell that carries data-SUcode, so the supplier
                 ' code stays with the tick.
                 s = s & "<td data-SUcode=" & IIf(Not IsDBNull(dtsuppliers.Rows(i)("SU_CODE")), dtsuppliers.Rows(i)("SU_CODE"), "") & " style='display:block;'><input type='checkbox' id='chk' /></td>"

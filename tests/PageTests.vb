@@ -5,7 +5,7 @@ Imports Xunit
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Public Class PageTests
-    Private Const Suppliers As String = "('S1','ACME PHARMA LTD'),('S2',NULL),('S3','beta drugs'),('S4','OTHER CO')"
+    Private Const Suppliers As String = "('S1','ACME PHARMA LTD'),('S2',NULL),('S3','beta drugs'),('S4','OTHER CO'),('S5','SMITH & SONS')"
     Private Const Orders As String =
         "('S1','2026-12-01','A1','PARACETAMOL 500MG TAB','PO-1'),('S3','2026-12-10','B2','amoxicillin syrup','PO-2')," &
         "('S1','2026-11-30','A1','EARLY ITEM','PO-0'),('S3','2026-12-11','B2','LATE ITEM','PO-3'),('S4','2026-12-05','C3','OTHER ITEM','PO-4')"
@@ -29,6 +29,7 @@ Public Class PageTests
         Assert.Contains("<td> Acme Pharma Ltd</td><td data-SUcode=S1 ", page)
         Assert.Contains("<td> Beta Drugs</td><td data-SUcode=S3 ", page)
         Assert.Contains("<td> </td><td data-SUcode=S2 ", page)
+        Assert.Contains("<td> Smith &amp; Sons</td><td data-SUcode=S5 ", page)
         Dim today = DateTime.Today.ToString("dd/MM/yyyy")
         Assert.Contains("id=""txtFrom"" type=""text"" maxlength=""10"" placeholder=""dd/mm/yyyy"" value=""" & today & """", page)
         Assert.Contains("id=""txtTo"" type=""text"" maxlength=""10"" placeholder=""dd/mm/yyyy"" value=""" & today & """", page)
