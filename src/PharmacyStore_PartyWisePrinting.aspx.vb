@@ -95,21 +95,21 @@ Partial Public Class PharmacyStore_PartyWisePrinting
     Protected Sub btnhideshow_Click(sender As Object, e As EventArgs) Handles btnhideshow.Click
         Dim objpharmacy As New PharmacyStoreBLL
         Dim dtsuppliers As New DataTable
-        Dim ffromdate As DateTime
-        Dim tToDate As DateTime
+        Dim fromDate As DateTime
+        Dim toDate As DateTime
         ' An empty value means no supplier was ticked, and the else branch shows a warning instead
         ' of searching.
         Dim sCode As String = hdncode.Value
         ' Both dates are parsed as dd/MM/yyyy, the same format Page_Load writes into the text
         ' boxes.
-        _genFun.ConvertToDate(txtFrom.Value, ffromdate, "dd/MM/yyyy")
-        _genFun.ConvertToDate(txtTo.Value, tToDate, "dd/MM/yyyy")
+        _genFun.ConvertToDate(txtFrom.Value, fromDate, "dd/MM/yyyy")
+        _genFun.ConvertToDate(txtTo.Value, toDate, "dd/MM/yyyy")
         ' These hidden fields get the entered range and codes whether or not any rows are found.
         fDate.Value = txtFrom.Value.Trim
         tDate.Value = txtTo.Value.Trim
         hdncode1.Value = hdncode.Value
         If sCode <> "" Then
-            dtsuppliers = objpharmacy.GetSupplierwiseDetails(ffromdate, tToDate, sCode)
+            dtsuppliers = objpharmacy.GetSupplierwiseDetails(fromDate, toDate, sCode)
             If dtsuppliers.Rows.Count > 0 Then
                 rptList.DataSource = dtsuppliers
                 rptList.DataBind()
